@@ -199,7 +199,7 @@ Public Class FormFSJ
         FileOpen = Mid((ComboBoxJInputFile.SelectedItem), 1, Len(ComboBoxJInputFile.SelectedItem) - 1)
         FileSave = TextBoxJOutputFolder.Text + "\"
         FileName = My.Computer.FileSystem.GetName(FileOpen)
-        FileName = Mid(FileName, 1, Len(FileName) - 4)
+        FileName = Mid(FileName, 1, Len(FileName) - 5)
         '下面行为意味着只有存在文件的情况才能用，目前规则是*.part1
         If Not My.Computer.FileSystem.FileExists(FileOpen + CStr(1)) Then
             ListViewColor(2)
