@@ -19,10 +19,9 @@ Public Class FormFSJTests
     ' Raises DragEnter on the target, then DragDrop when DragEnter accepted, as a real drop does.
     Private Function Drop(ByVal target As Control, ByVal item As String) As DragDropEffects
         Dim e As New DragEventArgs(New DataObject(DataFormats.FileDrop, New String() {item}), 0, 0, 0, DragDropEffects.All, DragDropEffects.None)
-        For Each handler In {"OnDragEnter", "OnDragDrop"}
-            If handler = "OnDragDrop" And e.Effect = DragDropEffects.None Then Exit For
-            GetType(Control).GetMethod(handler, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(target, New Object() {e})
-        Next
+        Dim raise = Sub(handler As String) GetType(Control).GetMethod(handler, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(target, New Object() {e})
+        raise("OnDragEnter")
+        If e.Effect <> DragDropEffects.None Then raise("OnDragDrop")
         Return e.Effect
     End Function
 
@@ -90,7 +89,7 @@ Public Class FormFSJTests
         Join(source + ".part1")
         Assert.Equal(data, File.ReadAllBytes(source))
         Assert.True(File.Exists(source + ".part3"))
-        Assert.Equal({My.Resources.Resource1.String1009, My.Resources.Resource1.String1010 & 3 & My.Resources.Resource1.String1011, My.Resources.Resource1.String1012}, LogRows().Skip(LogRows().Length - 3))
+        Assert.Equal({My.Resources.Resource1.String1009, My.Resources.Resource1.String1010 & 3 & My.Resources.Resource1.String1011, My.Resources.Resource1.String1012}, LogRows().Skip(2 + 3))
     End Sub
 
     <Fact>
