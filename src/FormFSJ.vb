@@ -228,9 +228,8 @@ Public Class FormFSJ
             Dim afl As String = CStr(My.Computer.FileSystem.ReadAllBytes(FileOpen + CStr(Snums)).Length)
             Dim ByteJoinFile(CInt(afl)) As Byte
             ByteJoinFile = My.Computer.FileSystem.ReadAllBytes(FileOpen + CStr(Snums))
-            ' Append mode: each part is added to the end of the output file. A file already there
-            ' keeps its old content in front of the joined data.
-            My.Computer.FileSystem.WriteAllBytes(FileSave + FileName, ByteJoinFile, True)
+            ' The first part replaces a file already there; each later part is appended to it.
+            My.Computer.FileSystem.WriteAllBytes(FileSave + FileName, ByteJoinFile, Snums > 1)
             If CheckBoxDeleteFile2.Checked Then
                 ' Each part is deleted as soon as it has been appended, not after the whole join.
                 My.Computer.FileSystem.DeleteFile(FileOpen + CStr(Snums))
@@ -366,31 +365,33 @@ Public Class FormFSJ
     Private Sub TextBoxSOutputFolder_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles TextBoxSOutputFolder.DragEnter
         Dim MyFiles As Array
         MyFiles = e.Data.GetData(DataFormats.FileDrop)
-        ' The whole attribute value is compared, so the test passes only when Directory is the
-        ' only attribute set.
-        If GetAttr(MyFiles(0)) = FileAttribute.Directory Then e.Effect = DragDropEffects.Copy '将文件的移动效果向量赋予拖动事件
+        If MyFiles Is Nothing Then Exit Sub
+        If (GetAttr(MyFiles(0)) And FileAttribute.Directory) = FileAttribute.Directory Then e.Effect = DragDropEffects.Copy '将文件的移动效果向量赋予拖动事件
         MyFiles = Nothing
     End Sub
 
     Private Sub TextBoxSInputFile_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles TextBoxSInputFile.DragEnter
         Dim MyFiles As Array
         MyFiles = e.Data.GetData(DataFormats.FileDrop)
-        ' Anything whose attributes are not exactly Directory is treated as a file.
-        If Not (GetAttr(MyFiles(0)) = FileAttribute.Directory) Then e.Effect = DragDropEffects.Copy '将文件的移动效果向量赋予拖动事件
+        If MyFiles Is Nothing Then Exit Sub
+        ' Anything without the Directory attribute is treated as a file.
+        If Not ((GetAttr(MyFiles(0)) And FileAttribute.Directory) = FileAttribute.Directory) Then e.Effect = DragDropEffects.Copy '将文件的移动效果向量赋予拖动事件
         MyFiles = Nothing
     End Sub
 
     Private Sub ComboBoxJInputFile_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles ComboBoxJInputFile.DragEnter
         Dim MyFiles As Array
         MyFiles = e.Data.GetData(DataFormats.FileDrop)
-        ' Only a name ending in ".part1" is accepted; Mid takes its last six characters.
-        If ((Not (GetAttr(MyFiles(0)) = FileAttribute.Directory)) And (Mid(MyFiles(0), Len(MyFiles(0)) - 5, 6) = ".part1")) Then e.Effect = DragDropEffects.Copy '将文件的移动效果向量赋予拖动事件
+        If MyFiles Is Nothing Then Exit Sub
+        ' Only a name ending in ".part1" is accepted.
+        If ((Not ((GetAttr(MyFiles(0)) And FileAttribute.Directory) = FileAttribute.Directory)) And (Strings.Right(MyFiles(0), 6) = ".part1")) Then e.Effect = DragDropEffects.Copy '将文件的移动效果向量赋予拖动事件
     End Sub
 
     Private Sub TextBoxJOutputFolder_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles TextBoxJOutputFolder.DragEnter
         Dim MyFiles As Array
         MyFiles = e.Data.GetData(DataFormats.FileDrop)
-        If GetAttr(MyFiles(0)) = FileAttribute.Directory Then e.Effect = DragDropEffects.Copy '将文件的移动效果向量赋予拖动事件
+        If MyFiles Is Nothing Then Exit Sub
+        If (GetAttr(MyFiles(0)) And FileAttribute.Directory) = FileAttribute.Directory Then e.Effect = DragDropEffects.Copy '将文件的移动效果向量赋予拖动事件
         MyFiles = Nothing
     End Sub
 
@@ -403,11 +404,12 @@ Public Class FormFSJ
     Private Sub TabPageJ_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles TabPageJ.DragEnter
         Dim MyFiles As Array
         MyFiles = e.Data.GetData(DataFormats.FileDrop)
+        If MyFiles Is Nothing Then Exit Sub
         ' The join tab accepts a .part1 file or a folder.
-        If ((Not (GetAttr(MyFiles(0)) = FileAttribute.Directory)) And (Mid(MyFiles(0), Len(MyFiles(0)) - 5, 6) = ".part1")) Then
+        If ((Not ((GetAttr(MyFiles(0)) And FileAttribute.Directory) = FileAttribute.Directory)) And (Strings.Right(MyFiles(0), 6) = ".part1")) Then
             e.Effect = DragDropEffects.Copy
         Else
-            If GetAttr(MyFiles(0)) = FileAttribute.Directory Then e.Effect = DragDropEffects.Copy '将文件的移动效果向量赋予拖动事件
+            If (GetAttr(MyFiles(0)) And FileAttribute.Directory) = FileAttribute.Directory Then e.Effect = DragDropEffects.Copy '将文件的移动效果向量赋予拖动事件
         End If
     End Sub
 
@@ -417,7 +419,7 @@ Public Class FormFSJ
         MyFiles = e.Data.GetData(DataFormats.FileDrop)
         ' A dropped folder sets only the output folder. A file sets the input and defaults the
         ' output to the file's folder.
-        If GetAttr(MyFiles(0)) = FileAttribute.Directory Then
+        If (GetAttr(MyFiles(0)) And FileAttribute.Directory) = FileAttribute.Directory Then
             '目标是文件夹
             TextBoxSOutputFolder.Text = MyFiles(0)
         Else
@@ -434,7 +436,7 @@ Public Class FormFSJ
         MyFiles = e.Data.GetData(DataFormats.FileDrop)
         ' A folder sets only the output folder. A file refills the part list in the same way as
         ' the input button.
-        If GetAttr(MyFiles(0)) = FileAttribute.Directory Then
+        If (GetAttr(MyFiles(0)) And FileAttribute.Directory) = FileAttribute.Directory Then
             '是文件夹
             TextBoxJOutputFolder.Text = MyFiles(0)
         Else

@@ -85,7 +85,6 @@ Public Class FormFSJTests
         Dim source = NewFile("in.bin", 2500)
         Dim data = File.ReadAllBytes(source)
         Split(source, 1, "KB")
-        File.Delete(source)
         Join(source + ".part1")
         Assert.Equal(data, File.ReadAllBytes(source))
         Assert.True(File.Exists(source + ".part3"))
@@ -132,6 +131,9 @@ Public Class FormFSJTests
         Assert.Equal(folder, Form.TextBoxSOutputFolder.Text)
         Assert.Equal(DragDropEffects.Copy, Drop(Form.TabPageS, Dir))
         Assert.Equal(Dir, Form.TextBoxSOutputFolder.Text)
+        Dim hidden = Directory.CreateDirectory(Path.Combine(Dir, ".hidden")).FullName
+        Drop(Form.TabPageS, hidden)
+        Assert.Equal(hidden, Form.TextBoxSOutputFolder.Text)
         Assert.Equal(DragDropEffects.Copy, Drop(Form.TabPageJ, folder))
         Assert.Equal(folder, Form.TextBoxJOutputFolder.Text)
         Assert.Equal(source, Form.TextBoxSInputFile.Text)
