@@ -4,7 +4,7 @@ Public Class FormFSJ
     Dim FileOpen As String, FileSave As String, FileName As String, ItemX As ListViewItem
 
     '这里设置ListView的颜色和背景色
-    Function ListViewColor(ByVal ColorX As Integer) As Integer
+    Sub ListViewColor(ByVal ColorX As Integer)
         ' Adds a log row stamped with the current time and styles it by level: 1 red, 2 blue, 3
         ' green. Callers then add the message to ItemX, so this call must come first.
         ItemX = ListViewShow.Items.Add(Now())
@@ -24,7 +24,7 @@ Public Class FormFSJ
         End Select
         ' Scrolls so the newest row stays visible.
         ListViewShow.TopItem = ListViewShow.Items(ListViewShow.Items.Count - 1)
-    End Function
+    End Sub
 
     '设置文字初始化
     Private Sub FormFSJ_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
