@@ -94,15 +94,13 @@ Public Class FormFSJ
             'Asc open binary read whole file to byte array
             ListViewColor(2)
             ItemX.SubItems.Add(My.Resources.Resource1.String1004)
-            ' afl holds the length as text. The arithmetic below converts it back to a number
-            ' implicitly.
-            Dim afl As String = CStr(My.Computer.FileSystem.ReadAllBytes(FileOpen).Length)
-            Dim ByteSplitFile(CInt(afl)) As Byte
-            ByteSplitFile = My.Computer.FileSystem.ReadAllBytes(FileOpen)
+            Dim ByteSplitFile As Byte() = My.Computer.FileSystem.ReadAllBytes(FileOpen)
+            ' A Double, so that the arithmetic below is done in Double and not in Single.
+            Dim FileLength As Double = ByteSplitFile.Length
             '计算分割数量，包括零头算上最后一个数量，零头与最后比例由最后填充
-            Snum = Fix(afl / Slen)
+            Snum = Fix(FileLength / Slen)
             '处理能整除的问题
-            If Snum = afl / Slen Then
+            If Snum = FileLength / Slen Then
                 Snum = Snum
             Else
                 Snum = Snum + 1
@@ -114,7 +112,7 @@ Public Class FormFSJ
             ItemX.SubItems.Add(My.Resources.Resource1.String1005 + CStr(Snum) + My.Resources.Resource1.String1006)
             Dim splitbyte As Double, snums As Integer
             '如果有零头
-            splitbyte = Snum - Fix(afl / Slen)
+            splitbyte = Snum - Fix(FileLength / Slen)
             If splitbyte > 0 Then
                 ' One full-size buffer is reused for every part except the last. WriteAllBytes
                 ' with False overwrites any part file of the same name.
@@ -131,12 +129,12 @@ Public Class FormFSJ
                 ByteLastFile = Nothing
                 ' SlenEnd is the last index of the final, shorter part. Example: 2500 bytes at 1
                 ' KB gives 2500 - 2 * 1024 - 1 = 451, so the array holds 452 bytes.
-                Dim SlenEnd As Integer = afl - (Snum - 1) * Slen - 1
+                Dim SlenEnd As Integer = FileLength - (Snum - 1) * Slen - 1
                 Dim ByteEndFile(SlenEnd) As Byte
                 ' This loop runs exactly once, for the last part.
                 For snums = Snum To Snum
                     ToolStripProgressBar1.Value += 1
-                    For s = 0 To CInt(afl - (Snum - 1) * Slen - 1)
+                    For s = 0 To SlenEnd
                         ByteEndFile(s) = ByteSplitFile(s + (Snum - 1) * Slen)
                     Next
                     My.Computer.FileSystem.WriteAllBytes(FileSave + FileName + ".part" + CStr(snums), ByteEndFile, False)
@@ -225,9 +223,7 @@ Public Class FormFSJ
         Snums = 1
         ToolStripProgressBar1.Maximum = CType(CInt(SplitNum), Int32)
         Do While Snums <= SplitNum
-            Dim afl As String = CStr(My.Computer.FileSystem.ReadAllBytes(FileOpen + CStr(Snums)).Length)
-            Dim ByteJoinFile(CInt(afl)) As Byte
-            ByteJoinFile = My.Computer.FileSystem.ReadAllBytes(FileOpen + CStr(Snums))
+            Dim ByteJoinFile As Byte() = My.Computer.FileSystem.ReadAllBytes(FileOpen + CStr(Snums))
             ' The first part replaces a file already there; each later part is appended to it.
             My.Computer.FileSystem.WriteAllBytes(FileSave + FileName, ByteJoinFile, Snums > 1)
             If CheckBoxDeleteFile2.Checked Then
