@@ -194,7 +194,7 @@ Public Class FormFSJ
         ComboBoxJInputFile.SelectedIndex = 0
         ' Item 0 is the full path of the .part1 file. Dropping its final character leaves the stem
         ' that each part number is appended to.
-        FileOpen = Mid((ComboBoxJInputFile.SelectedItem), 1, Len(ComboBoxJInputFile.SelectedItem) - 1)
+        FileOpen = Mid(ComboBoxJInputFile.SelectedItem, 1, Len(ComboBoxJInputFile.SelectedItem) - 1)
         FileSave = TextBoxJOutputFolder.Text + "\"
         FileName = My.Computer.FileSystem.GetName(FileOpen)
         FileName = Mid(FileName, 1, Len(FileName) - 5)
@@ -221,7 +221,7 @@ Public Class FormFSJ
         End While
         SplitNum = Snums - 1
         Snums = 1
-        ToolStripProgressBar1.Maximum = CType(CInt(SplitNum), Int32)
+        ToolStripProgressBar1.Maximum = SplitNum
         Do While Snums <= SplitNum
             Dim ByteJoinFile As Byte() = My.Computer.FileSystem.ReadAllBytes(FileOpen + CStr(Snums))
             ' The first part replaces a file already there; each later part is appended to it.
@@ -231,7 +231,7 @@ Public Class FormFSJ
                 My.Computer.FileSystem.DeleteFile(FileOpen + CStr(Snums))
             End If
             ' Progress shows the number of the part just appended.
-            ToolStripProgressBar1.Value = CType(Snums, Integer)
+            ToolStripProgressBar1.Value = Snums
             Snums = Snums + 1
             ByteJoinFile = Nothing
         Loop
