@@ -110,23 +110,23 @@ Public Class FormFSJ
             ToolStripProgressBar1.Value = 0
             ListViewColor(2)
             ItemX.SubItems.Add(My.Resources.Resource1.String1005 + CStr(Snum) + My.Resources.Resource1.String1006)
-            Dim splitbyte As Double, snums As Integer
+            Dim Leftover As Double, snums As Integer
             '如果有零头
-            splitbyte = Snum - Fix(FileLength / Slen)
-            If splitbyte > 0 Then
+            Leftover = Snum - Fix(FileLength / Slen)
+            If Leftover > 0 Then
                 ' One full-size buffer is reused for every part except the last. WriteAllBytes
                 ' with False overwrites any part file of the same name.
-                Dim ByteLastFile(Slen - 1) As Byte
+                Dim BytePartFile(Slen - 1) As Byte
                 For snums = 1 To Snum - 1
                     ToolStripProgressBar1.Value += 1
                     For s = 0 To Slen - 1
-                        ByteLastFile(s) = ByteSplitFile(s + (snums - 1) * Slen)
+                        BytePartFile(s) = ByteSplitFile(s + (snums - 1) * Slen)
                     Next
                     ' Parts are named source name + ".part" + 1-based index. The joiner finds them
                     ' by this exact pattern, starting at 1.
-                    My.Computer.FileSystem.WriteAllBytes(FileSave + FileName + ".part" + CStr(snums), ByteLastFile, False)
+                    My.Computer.FileSystem.WriteAllBytes(FileSave + FileName + ".part" + CStr(snums), BytePartFile, False)
                 Next
-                ByteLastFile = Nothing
+                BytePartFile = Nothing
                 ' SlenEnd is the last index of the final, shorter part. Example: 2500 bytes at 1
                 ' KB gives 2500 - 2 * 1024 - 1 = 451, so the array holds 452 bytes.
                 Dim SlenEnd As Integer = FileLength - (Snum - 1) * Slen - 1
@@ -140,16 +140,16 @@ Public Class FormFSJ
                     My.Computer.FileSystem.WriteAllBytes(FileSave + FileName + ".part" + CStr(snums), ByteEndFile, False)
                 Next
                 ByteEndFile = Nothing
-            ElseIf splitbyte = 0 Then
-                Dim ByteLastFile(Slen - 1) As Byte
+            ElseIf Leftover = 0 Then
+                Dim BytePartFile(Slen - 1) As Byte
                 For snums = 1 To CInt(Snum)
                     ToolStripProgressBar1.Value += 1
                     For s = 0 To Slen - 1
-                        ByteLastFile(s) = ByteSplitFile(s + (snums - 1) * Slen)
+                        BytePartFile(s) = ByteSplitFile(s + (snums - 1) * Slen)
                     Next
-                    My.Computer.FileSystem.WriteAllBytes(FileSave + FileName + ".part" + CStr(snums), ByteLastFile, False)
+                    My.Computer.FileSystem.WriteAllBytes(FileSave + FileName + ".part" + CStr(snums), BytePartFile, False)
                 Next
-                ByteLastFile = Nothing
+                BytePartFile = Nothing
             End If
             ByteSplitFile = Nothing
 
@@ -267,21 +267,21 @@ Public Class FormFSJ
             Snums = 1
             While Snums > 0
                 If My.Computer.FileSystem.FileExists(FileOpen + CStr(Snums)) Then '判断文件是否存在
-                    Dim AFL As String = CStr(FileLen(FileOpen + CStr(Snums)))  '可以存无限长的数字，哪怕1.0E+321073741823
-                    Dim AF As String, fls As String
-                    AF = ""
-                    fls = ""
+                    Dim LengthDigits As String = CStr(FileLen(FileOpen + CStr(Snums)))  '可以存无限长的数字，哪怕1.0E+321073741823
+                    Dim Digit As String, LengthText As String
+                    Digit = ""
+                    LengthText = ""
                     ' Digits are prepended right to left, with a comma before every third.
                     ' Example: "1234567" becomes "1,234,567". A length that is a multiple of
                     ' three, e.g. "123456", leaves ",123,456", and the next line strips that
                     ' leading comma.
-                    For i = 1 To Len(AFL) '1到长度价3的倍数才加“,”
-                        AF = Mid(AFL, Len(AFL) + 1 - i, 1)
-                        fls = AF + fls
-                        If (i \ 3 = i / 3) Then fls = "," + fls
+                    For i = 1 To Len(LengthDigits) '1到长度价3的倍数才加“,”
+                        Digit = Mid(LengthDigits, Len(LengthDigits) + 1 - i, 1)
+                        LengthText = Digit + LengthText
+                        If (i \ 3 = i / 3) Then LengthText = "," + LengthText
                     Next
-                    If Mid(fls, 1, 1) = "," Then fls = Mid(fls, 2, Len(fls) - 1)
-                    ComboBoxJInputFile.Items.Add(FileName + Snums.ToString + "  :  " + fls + " Byte")
+                    If Mid(LengthText, 1, 1) = "," Then LengthText = Mid(LengthText, 2, Len(LengthText) - 1)
+                    ComboBoxJInputFile.Items.Add(FileName + Snums.ToString + "  :  " + LengthText + " Byte")
                     Snums = Snums + 1
                 Else
                     Exit While
@@ -331,17 +331,17 @@ Public Class FormFSJ
         Snums = 1
         While Snums > 0
             If My.Computer.FileSystem.FileExists(FileOpen + CStr(Snums)) Then '判断文件是否存在
-                Dim AFL As String = CStr(FileLen(FileOpen + CStr(Snums)))  '可以存无限长的数字，哪怕1.0E+321073741823
-                Dim AF As String, fls As String
-                AF = ""
-                fls = ""
-                For i = 1 To Len(AFL) '1到长度价3的倍数才加“,”
-                    AF = Mid(AFL, Len(AFL) + 1 - i, 1)
-                    fls = AF + fls
-                    If (i \ 3 = i / 3) Then fls = "," + fls
+                Dim LengthDigits As String = CStr(FileLen(FileOpen + CStr(Snums)))  '可以存无限长的数字，哪怕1.0E+321073741823
+                Dim Digit As String, LengthText As String
+                Digit = ""
+                LengthText = ""
+                For i = 1 To Len(LengthDigits) '1到长度价3的倍数才加“,”
+                    Digit = Mid(LengthDigits, Len(LengthDigits) + 1 - i, 1)
+                    LengthText = Digit + LengthText
+                    If (i \ 3 = i / 3) Then LengthText = "," + LengthText
                 Next
-                If Mid(fls, 1, 1) = "," Then fls = Mid(fls, 2, Len(fls) - 1)
-                ComboBoxJInputFile.Items.Add(FileName + Snums.ToString + "  :  " + fls + " Byte")
+                If Mid(LengthText, 1, 1) = "," Then LengthText = Mid(LengthText, 2, Len(LengthText) - 1)
+                ComboBoxJInputFile.Items.Add(FileName + Snums.ToString + "  :  " + LengthText + " Byte")
                 Snums = Snums + 1
             Else
                 Exit While
@@ -447,17 +447,17 @@ Public Class FormFSJ
             Snums = 1
             While Snums > 0
                 If My.Computer.FileSystem.FileExists(FileOpen + CStr(Snums)) Then '判断文件是否存在
-                    Dim AFL As String = CStr(FileLen(FileOpen + CStr(Snums)))  '可以存无限长的数字，哪怕1.0E+321073741823
-                    Dim AF As String, fls As String
-                    AF = ""
-                    fls = ""
-                    For i = 1 To Len(AFL) '1到长度价3的倍数才加“,”
-                        AF = Mid(AFL, Len(AFL) + 1 - i, 1)
-                        fls = AF + fls
-                        If (i \ 3 = i / 3) Then fls = "," + fls
+                    Dim LengthDigits As String = CStr(FileLen(FileOpen + CStr(Snums)))  '可以存无限长的数字，哪怕1.0E+321073741823
+                    Dim Digit As String, LengthText As String
+                    Digit = ""
+                    LengthText = ""
+                    For i = 1 To Len(LengthDigits) '1到长度价3的倍数才加“,”
+                        Digit = Mid(LengthDigits, Len(LengthDigits) + 1 - i, 1)
+                        LengthText = Digit + LengthText
+                        If (i \ 3 = i / 3) Then LengthText = "," + LengthText
                     Next
-                    If Mid(fls, 1, 1) = "," Then fls = Mid(fls, 2, Len(fls) - 1)
-                    ComboBoxJInputFile.Items.Add(FileName + Snums.ToString + "  :  " + fls + " Byte")
+                    If Mid(LengthText, 1, 1) = "," Then LengthText = Mid(LengthText, 2, Len(LengthText) - 1)
+                    ComboBoxJInputFile.Items.Add(FileName + Snums.ToString + "  :  " + LengthText + " Byte")
                     Snums = Snums + 1
                 Else
                     Exit While
